@@ -182,6 +182,9 @@ Public Class Form1
             MsgBox(exp.Message)
         End Try
 
+        If lol = False And badbrush = False Then
+            tempAusgabe += temp & "}"
+        End If
         tempAusgabe += Chr(13) & Chr(10) & "}"
 
         PB.Value = 0
@@ -242,7 +245,7 @@ Public Class Form1
         Else
             If FolderBrowserDialog3.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 My.Settings.outputMapPath = FolderBrowserDialog3.SelectedPath
-                output = FolderBrowserDialog3.SelectedPath
+                outputMap = FolderBrowserDialog3.SelectedPath
             End If
         End If
     End Sub
