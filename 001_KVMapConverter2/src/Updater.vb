@@ -45,7 +45,7 @@ Public Class Updater
             End Try
         End If
 
-        clicked = True
+        Me.clicked = clicked
 
         Select Case bit
             Case 0
