@@ -23,9 +23,12 @@ Public MustInherit Class FormTest
         Settings.outputMapPath = NewFolder()
     End Sub
 
-    Protected Shared Function NewFolder() As String
+    Private ReadOnly folders As New Collections.Generic.List(Of String)
+
+    Protected Function NewFolder() As String
         Dim dir As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Directory.CreateDirectory(dir)
+        folders.Add(dir)
         Return dir
     End Function
 
@@ -39,5 +42,8 @@ Public MustInherit Class FormTest
             f.Dispose()
         Next
         Forms.Options.Dispose()
+        For Each dir As String In folders
+            Directory.Delete(dir, True)
+        Next
     End Sub
 End Class

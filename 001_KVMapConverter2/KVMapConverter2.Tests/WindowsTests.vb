@@ -1,13 +1,14 @@
 Public Class WindowsTests
     Inherits FormTest
 
-    ' Job 1: what is saved on exit comes back, a value still at its default among it.
+    ' Job 1: what is saved on exit comes back, a value still at its default and the line end of
+    ' the light settings among it.
     <Fact>
     Public Sub SavedSettingsComeBackAfterAReload()
-        Settings.language = "Nederlands"
+        Settings.lightSettings = """sunlight"" ""1""" & vbCrLf
         Settings.Save()
         Settings.Reload()
-        Assert.Equal("Nederlands", Settings.language)
+        Assert.Equal("""sunlight"" ""1""" & vbLf, Settings.lightSettings.Replace(vbCr, ""))
         Assert.Equal("v0.9.0.2", Settings.version)
     End Sub
 
