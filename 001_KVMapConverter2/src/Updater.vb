@@ -99,7 +99,10 @@ Public Class Updater
                         stream.Flush()
                         stream.Close()
                         Process.Start("bRenamer.exe", """" + program + ".update"" """ + program + ".exe""")
-                        Application.Exit()
+                        ' Options is still open as a modal dialog, and Application.Exit does not end
+                        ' Mono's main loop then; End does, once the settings are saved as on exit.
+                        My.Settings.Save()
+                        End
                     End If
                 Else
                     MessageBox.Show(Me.noNewVersionText, Me.noNewVersionTitle, MessageBoxButtons.OK, MessageBoxIcon.Information)
