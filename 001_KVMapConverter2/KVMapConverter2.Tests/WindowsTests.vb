@@ -1,15 +1,23 @@
 Public Class WindowsTests
     Inherits FormTest
 
-    ' Job 1: what is saved on exit comes back, a value still at its default and the line end of
-    ' the light settings among it.
+    ' Job 1: what is saved on exit comes back, the line end of the light settings among it, while
+    ' a setting never set follows the default of the build that runs, as after an update.
     <Fact>
     Public Sub SavedSettingsComeBackAfterAReload()
         Settings.lightSettings = """sunlight"" ""1""" & vbCrLf
         Settings.Save()
-        Settings.Reload()
-        Assert.Equal("""sunlight"" ""1""" & vbLf, Settings.lightSettings.Replace(vbCr, ""))
-        Assert.Equal("v0.9.0.2", Settings.version)
+        Dim version As Configuration.SettingsProperty = Settings.Properties("version")
+        Dim saved As Object = version.DefaultValue
+        Try
+            version.DefaultValue = "<string>v0.9.0.3</string>"
+            Settings.Reload()
+            Assert.Equal("""sunlight"" ""1""" & vbLf, Settings.lightSettings.Replace(vbCr, ""))
+            Assert.Equal("v0.9.0.3", Settings.version)
+        Finally
+            version.DefaultValue = saved
+            Settings.Reload()
+        End Try
     End Sub
 
     ' Job 6: OK stores the dialog's values and the preset's light settings.

@@ -13,11 +13,14 @@ Namespace My
             Next
         End Sub
 
-        ' Mono writes only the values that were serialized, and a value still at its default has
-        ' none; giving each value its own PropertyValue again makes every setting be written.
+        ' Only what the program set or read from user.config is written, so that a setting it never
+        ' set, such as the version, follows the default of the build that runs. Mono decides
+        ' UsingDefaultValue only when a value is read, and writes an unread one blank, so each
+        ' value is read once before a value still at its default is dropped.
         Private Sub MySettings_SettingsSaving(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.SettingsSaving
-            For Each value As System.Configuration.SettingsPropertyValue In Me.PropertyValues
-                value.PropertyValue = value.PropertyValue
+            For Each value As System.Configuration.SettingsPropertyValue In New System.Collections.ArrayList(Me.PropertyValues)
+                Dim unused As Object = value.PropertyValue
+                If value.UsingDefaultValue Then Me.PropertyValues.Remove(value.Name)
             Next
         End Sub
 
