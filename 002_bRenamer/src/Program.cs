@@ -11,7 +11,8 @@ namespace bRenamer
         {
             try
             {
-                if (args.Length == 2)
+                // Without the update there is nothing to move, so the program file is left as it is.
+                if (args.Length == 2 && File.Exists(args[0]))
                 {
                     while (true)
                     {
