@@ -14,6 +14,20 @@ Public Class Form1Tests
         form.Button11.PerformClick()
         Assert.Equal({"0.vmf", "a.vmf", "b.vmf"}, form.liste.Items.Cast(Of String)().Select(Function(s) s.Substring(s.LastIndexOf("\") + 1)))
     End Sub
+
+    ' A missing input folder leaves the list empty; a folder on a network share keeps its "\\".
+    <Fact>
+    Public Sub ListsNothingForAMissingFolderAndKeepsAShareFolder()
+        File.WriteAllText(Path.Combine(Settings.inputPath, "a.vmf"), "")
+        Dim share As String = "\\" & Settings.inputPath.Substring(1).Replace("/", "\")
+        Settings.inputPath &= "\missing"
+        Dim form As Form1 = LoadForm1()
+        Assert.Empty(form.liste.Items)
+
+        form.FolderBrowserDialog1.SelectedPath = share
+        form.Button11.PerformClick()
+        Assert.Equal({share & "\a.vmf"}, form.liste.Items.Cast(Of String)())
+    End Sub
 End Class
 
 Public Class ConvertTests

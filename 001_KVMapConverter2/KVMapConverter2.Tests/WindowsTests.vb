@@ -48,6 +48,16 @@ Public Class WindowsTests
     End Sub
 
     <Fact>
+    Public Sub OptionsDistrictPresetStoresAColourOfFractions()
+        Dim dialog As Options = Forms.Options
+        dialog.Show()
+        dialog.CreateMap.Checked = True
+        dialog.ComboBox4.SelectedItem = "mp_citystreets (District)"
+        dialog.OK_Button.PerformClick()
+        Assert.Contains("""_color"" "".74 .68 .56""", Settings.lightSettings)
+    End Sub
+
+    <Fact>
     Public Sub OptionsOwnPresetStoresTheOwnLightSettings()
         Settings.tempLightSettings = """sunlight"" ""2"""
         Dim dialog As Options = Forms.Options

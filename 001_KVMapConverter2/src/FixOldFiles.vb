@@ -30,7 +30,7 @@ Public Class FixOldFiles
             Me.Text = title & "Fixing: " & file.Substring(file.LastIndexOf("\") + 1)
         End If
         eingabe = tmp.ReadToEnd
-        wb = Split(eingabe, vbNewLine)
+        wb = Split(eingabe.Replace(vbCrLf, vbLf), vbLf)
         anzahlZeichen = wb.Length
         tmp.Close()
         tempAusgabe = ""
@@ -56,9 +56,9 @@ Public Class FixOldFiles
             MsgBox(ex.Message)
         End Try
         PB.Value = 0
-        ' Splits at the first ".map", ignoring case, so "C:\maps\bridge.map" becomes
+        ' Cuts at the last ".map", ignoring case, so "C:\maps\bridge.map" becomes
         ' "C:\maps\bridge" and then "C:\maps\bridge_fixed.map".
-        tempSave = Split(file, ".map", 2, CompareMethod.Text)
+        tempSave(0) = file.Substring(0, InStrRev(file, ".map", , CompareMethod.Text) - 1)
         file = tempSave(0).ToString & "_fixed" & ".map"
 
         ' False overwrites any earlier _fixed file.
@@ -87,8 +87,9 @@ Public Class FixOldFiles
                 ' Only names ending in lowercase ".map" are listed, each as a full path for fix().
                 If str.EndsWith(".map") Then
                     Dim strTemp As String = SourcePath & "\" & str
-                    ' A drive root ends in "\", so "C:\" & "\" & "a.map" collapses to "C:\a.map".
-                    strTemp = strTemp.Replace("\\", "\")
+                    ' A drive root ends in "\", so "C:\" & "\" & "a.map" collapses to "C:\a.map"; the
+                    ' first character is kept apart, so a share's leading "\\" stays.
+                    strTemp = strTemp.Substring(0, 1) & strTemp.Substring(1).Replace("\\", "\")
                     fixListe.Items.Add(strTemp)
                 End If
             Next

@@ -43,7 +43,7 @@ Public Class Form1
                     Continue For
                 Else
                     Dim all As String = PFAD + "\" + s
-                    all = all.Replace("\\", "\")
+                    all = all.Substring(0, 1) & all.Substring(1).Replace("\\", "\")
                     liste.Items.Add(all)
                 End If
             Next
@@ -198,7 +198,7 @@ Public Class Form1
             Directory.CreateDirectory(output)
         End If
 
-        tempsave = Split(file, ".vmf", 2, CompareMethod.Text)
+        tempsave(0) = file.Substring(0, InStrRev(file, ".vmf", , CompareMethod.Text) - 1)
         file = tempsave(0).ToString & ".map"
         file = file.Substring(file.LastIndexOf("\") + 1)
 
@@ -518,15 +518,17 @@ Public Class Form1
         Dim PFAD As String = FolderBrowserDialog1.SelectedPath
         Dim allefiles As List(Of String) = New List(Of String)
 
-        For Each elem As IO.FileInfo In New IO.DirectoryInfo(PFAD).GetFiles
-            allefiles.Add(elem.Name)
-        Next
+        If Directory.Exists(PFAD) Then
+            For Each elem As IO.FileInfo In New IO.DirectoryInfo(PFAD).GetFiles
+                allefiles.Add(elem.Name)
+            Next
+        End If
         allefiles.Sort()
         liste.Items.Clear()
         For Each s As String In allefiles
             If Not s.EndsWith(".vmf") Then Continue For
             Dim all As String = PFAD + "\" + s
-            all = all.Replace("\\", "\")
+            all = all.Substring(0, 1) & all.Substring(1).Replace("\\", "\")
             liste.Items.Add(all)
         Next
 
@@ -623,15 +625,17 @@ Public Class Form1
         Dim PFAD As String = FolderBrowserDialog1.SelectedPath
         Dim allefiles As List(Of String) = New List(Of String)
 
-        For Each elem As IO.FileInfo In New IO.DirectoryInfo(PFAD).GetFiles
-            allefiles.Add(elem.Name)
-        Next
+        If Directory.Exists(PFAD) Then
+            For Each elem As IO.FileInfo In New IO.DirectoryInfo(PFAD).GetFiles
+                allefiles.Add(elem.Name)
+            Next
+        End If
         allefiles.Sort()
         liste.Items.Clear()
         For Each s As String In allefiles
             If Not s.EndsWith(".vmf") Then Continue For
             Dim all As String = PFAD + "\" + s
-            all = all.Replace("\\", "\")
+            all = all.Substring(0, 1) & all.Substring(1).Replace("\\", "\")
             liste.Items.Add(all)
         Next
     End Sub

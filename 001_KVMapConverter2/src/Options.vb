@@ -19,7 +19,7 @@ Public Class Options
                 Case "mp_cargoship (Wetwork)"
                     My.Settings.lightSettings = """RadiosityScale"" ""2""" & vbNewLine & """contrastGain"" ""0.15""" & vbNewLine & """diffusefraction"" ""0.15""" & vbNewLine & """_color"" ""0.5 0.5 0.7""" & vbNewLine & """sunlight"" ""1.3""" & vbNewLine & """sundirection"" ""-25 315 0""" & vbNewLine & """sundiffusecolor"" ""0.5 0.5 0.7""" & vbNewLine & """suncolor"" ""0.5 0.6 1.000000""" & vbNewLine & """ambient"" "".1""" & vbNewLine
                 Case "mp_citystreets (District)"
-                    My.Settings.lightSettings = """radiosityScale"" ""2.5""" & vbNewLine & """diffusefraction"" ""0.5""" & vbNewLine & """_color"" "".74 .68 56""" & vbNewLine & """sunlight"" "".78""" & vbNewLine & """sundirection"" ""-67 97 0""" & vbNewLine & """sundiffusecolor"" ""1 .89 .74""" & vbNewLine & """suncolor"" ""1 0.92 0.88""" & vbNewLine & """ambient"" "".2""" & vbNewLine
+                    My.Settings.lightSettings = """radiosityScale"" ""2.5""" & vbNewLine & """diffusefraction"" ""0.5""" & vbNewLine & """_color"" "".74 .68 .56""" & vbNewLine & """sunlight"" "".78""" & vbNewLine & """sundirection"" ""-67 97 0""" & vbNewLine & """sundiffusecolor"" ""1 .89 .74""" & vbNewLine & """suncolor"" ""1 0.92 0.88""" & vbNewLine & """ambient"" "".2""" & vbNewLine
                 Case "mp_convoy (Ambush)"
                     My.Settings.lightSettings = """diffusefraction"" ""0.1""" & vbNewLine & """sundiffusecolor"" "".75 .84 1""" & vbNewLine & """sundirection"" ""-30 -340 0""" & vbNewLine & """suncolor"" "".85 .76 .53""" & vbNewLine & """sunlight"" ""1.6""" & vbNewLine & """ambient"" ""0.3""" & vbNewLine & """_color"" "".75 .84 1""" & vbNewLine
                 Case "mp_countdown (Countdown)"
