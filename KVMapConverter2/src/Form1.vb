@@ -5,21 +5,17 @@ Public Class Form1
 
     Dim title As String = "BRARIRA Map Converter #2 BETA 2 ( .vmf -> .map ) - "
     Dim title_normal As String = "BRARIRA Map Converter #2 BETA 2 ( .vmf -> .map ) - Source Engine -> Call of Duty 4"
-    Dim wb() As String
+    Dim zeilen() As String
     Dim eingabe As String
     Dim output As String
     Dim outputMap As String
-    Dim lol As Boolean = False
-    Dim tempsave(2) As String
+    Dim noBrushYet As Boolean = False
     Dim texturNoDraw As String
     Dim textur As String
     Dim remToolBrushes As Boolean
     Dim createPrefab As Boolean
     Dim tempAusgabe As String
     Dim tempP As Integer = 0
-    Dim zi As Integer = 0
-    Dim len As Integer = 0
-    Dim P As Integer = 0
     Dim clicked As Boolean = False
     Dim isx64 As Boolean = IntPtr.Size = 8
     Dim version As String = My.Settings.version
@@ -56,11 +52,11 @@ Public Class Form1
         Next
         Me.Text = title_normal
         If My.Settings.language = "Deutsch" Then
-            MsgBox("Alle Dateien erfolgreich repariert!" & vbCrLf & vbCrLf & "Deine .map Dateien wurden in dem ordner gespeichert, den du gewählt hast:" & vbCrLf & vbCrLf & output & "\", 64, "BRARIRA Map Converter 2")
+            MsgBox("Alle Dateien erfolgreich repariert!" & vbCrLf & vbCrLf & "Deine .map Dateien wurden in dem ordner gespeichert, den du gewählt hast:" & vbCrLf & vbCrLf & output & "\", MsgBoxStyle.Information, "BRARIRA Map Converter 2")
         ElseIf My.Settings.language = "Nederlands" Then
-            MsgBox("Alle bestand succesrijk omvormt!" & vbCrLf & vbCrLf & ".map bestand van jou opslaan tan output:" & vbCrLf & vbCrLf & output & "\", 64, "BRARIRA Map Converter 2")
+            MsgBox("Alle bestand succesrijk omvormt!" & vbCrLf & vbCrLf & ".map bestand van jou opslaan tan output:" & vbCrLf & vbCrLf & output & "\", MsgBoxStyle.Information, "BRARIRA Map Converter 2")
         Else
-            MsgBox("All files successfully fixed!" & vbCrLf & vbCrLf & "Your .map files were saved in the folder you chose:" & vbCrLf & vbCrLf & output & "\", 64, "BRARIRA Map Converter 2")
+            MsgBox("All files successfully fixed!" & vbCrLf & vbCrLf & "Your .map files were saved in the folder you chose:" & vbCrLf & vbCrLf & output & "\", MsgBoxStyle.Information, "BRARIRA Map Converter 2")
         End If
     End Sub
 
@@ -88,8 +84,8 @@ Public Class Form1
             Me.Text = title & "Reading: " & file.Substring(file.LastIndexOf("\") + 1)
         End If
         eingabe = stream.ReadToEnd()
-        wb = Split(eingabe, Chr(13) & Chr(10))
-        count1 = wb.Length
+        zeilen = Split(eingabe, Chr(13) & Chr(10))
+        count1 = zeilen.Length
         stream.Close()
 
         If My.Settings.language = "Deutsch" Then
@@ -121,28 +117,28 @@ Public Class Form1
              Chr(34) & "classname" & Chr(34) & " " & Chr(34) & "worldspawn" & Chr(34)
         End If
 
-        lol = True
+        noBrushYet = True
 
         Try
-            For Each elem In wb
+            For Each elem In zeilen
                 If Not elem Is Nothing Then
 
 
                     If elem.Contains(Chr(9) & "solid") Then
-                        If lol = False And badbrush = False Then
+                        If noBrushYet = False And badbrush = False Then
                             tempAusgabe += temp & "}"
                             temp = ""
-                        ElseIf lol = False And badbrush = True Then
+                        ElseIf noBrushYet = False And badbrush = True Then
                             temp = ""
                             badbrush = False
                         End If
-                        lol = False
+                        noBrushYet = False
 
                         If badbrush = False Then
                             temp += Chr(13) & Chr(10) & "// brush " & Chr(13) & Chr(10) & "{" & Chr(13) & Chr(10)
                         End If
                     ElseIf elem.Contains(Chr(34) & "plane" & Chr(34) & " " & Chr(34)) Then
-                        temptemp = Split(elem.ToString, Chr(34) & "plane" & Chr(34) & " " & Chr(34), 2, CompareMethod.Text)
+                        temptemp = Split(elem, Chr(34) & "plane" & Chr(34) & " " & Chr(34), 2, CompareMethod.Text)
                         brush = temptemp(1)
                         brush = brush.Substring(0, brush.Length - 1)
                         temp += " " & brush
@@ -182,7 +178,7 @@ Public Class Form1
             MsgBox(exp.Message)
         End Try
 
-        If lol = False And badbrush = False Then
+        If noBrushYet = False And badbrush = False Then
             tempAusgabe += temp & "}"
         End If
         tempAusgabe += Chr(13) & Chr(10) & "}"
@@ -198,8 +194,7 @@ Public Class Form1
             Directory.CreateDirectory(output)
         End If
 
-        tempsave(0) = file.Substring(0, InStrRev(file, ".vmf", , CompareMethod.Text) - 1)
-        file = tempsave(0).ToString & ".map"
+        file = file.Substring(0, InStrRev(file, ".vmf", , CompareMethod.Text) - 1) & ".map"
         file = file.Substring(file.LastIndexOf("\") + 1)
 
         Dim writer As StreamWriter = New StreamWriter(output & "\" & file, False)
@@ -311,7 +306,7 @@ Public Class Form1
                        "- ""Alte Dateien reparieren""-Funktion hinzugefügt" + vbCrLf +
                        "- Web-Browser bei ""Hilfe"" hinzugefügt" + vbCrLf + vbCrLf +
                        "Bugfixes: v0.9.0.1" + vbCrLf +
-                       "- nun sind alle Brushes fest, deshalb fällt man durch sie nicht mehr hindurch :)", 64, "Update abgeschlossen")
+                       "- nun sind alle Brushes fest, deshalb fällt man durch sie nicht mehr hindurch :)", MsgBoxStyle.Information, "Update abgeschlossen")
             ElseIf My.Settings.language = "Nederlands" Then
                 MsgBox("Dank u well van updating op versie 0.9.0.2" + vbCrLf + vbCrLf +
                        "Bugfixes v0.9.0.2:" + vbCrLf +
@@ -319,7 +314,7 @@ Public Class Form1
                        "- ""Oud bestand repareren""-function op de proppen komen met" + vbCrLf +
                        "- Browser beg ""Hulp"" op de proppen komen met" + vbCrLf + vbCrLf +
                        "Bugfixes v0.9.0.1:" + vbCrLf +
-                       "- wel alle brushes vast, dus u niet mislukken :)", 64, "Update voleindet")
+                       "- wel alle brushes vast, dus u niet mislukken :)", MsgBoxStyle.Information, "Update voleindet")
             Else
                 MsgBox("Thanks for updating to version 0.9.0.2" + vbCrLf + vbCrLf +
                        "Bugfixes v0.9.0.2:" + vbCrLf +
@@ -327,7 +322,7 @@ Public Class Form1
                        "- ""Fix old files""-function added" + vbCrLf +
                        "- Web-browser added at ""Help""" + vbCrLf + vbCrLf +
                        "Bugfixes v0.9.0.1:" + vbCrLf +
-                       "- now all brushes are solid, so you don't fall through them any longer :)", 64, "Update complete")
+                       "- now all brushes are solid, so you don't fall through them any longer :)", MsgBoxStyle.Information, "Update complete")
 
             End If
 
@@ -503,14 +498,14 @@ Public Class Form1
 
         If My.Settings.autoUpdate = True Then
             If My.Settings.UpdateTime = 0 Then
-                update(0, 1)
+                update(0, True)
             ElseIf My.Settings.UpdateTime = 1 Then
                 If DateDiff(DateInterval.DayOfYear, DateTime.Parse(My.Settings.lastUpdate), Today()) >= 1 Then
-                    update(0, 1)
+                    update(0, True)
                 End If
             ElseIf My.Settings.UpdateTime = 2 Then
                 If DateDiff(DateInterval.DayOfYear, DateTime.Parse(My.Settings.lastUpdate), Today()) >= 6 Then
-                    update(0, 1)
+                    update(0, True)
                 End If
             End If
         End If
@@ -549,9 +544,9 @@ Public Class Form1
         Select Case bit
 
             Case 0
-                isx64 = 0
+                isx64 = False
             Case 1
-                isx64 = 1
+                isx64 = True
         End Select
 
         Dim updateThreadNow As New Threading.Thread(AddressOf updatethread)
@@ -561,7 +556,7 @@ Public Class Form1
 
     Private Sub updatethread()
         Try
-            Dim relativepath As String
+            Dim updateLink As String
             Dim socket As New Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.Tcp)
             socket.Connect("updates.example", 1313)
             If socket.Connected = True Then
@@ -581,15 +576,13 @@ Public Class Form1
                 socket.Close()
 
                 My.Settings.lastUpdate = Date.UtcNow
-                relativepath = System.Text.Encoding.Default.GetString(temp)
+                updateLink = System.Text.Encoding.Default.GetString(temp)
                 If String.Compare(version, Me.version) <> 0 Then
-                    Dim yesnocancel As Boolean = MessageBox.Show(newVersionQuestion, newVersionTitle, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = DialogResult.Yes
-                    If yesnocancel Then
+                    If MessageBox.Show(newVersionQuestion, newVersionTitle, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = DialogResult.Yes Then
 
-                        My.Computer.Network.DownloadFile(relativepath, program & ".update")
+                        My.Computer.Network.DownloadFile(updateLink, program & ".update")
 
                         Dim bRen As FileStream = File.Open("bRenamer.exe", FileMode.Create)
-                        Dim arr As Byte() = bRenamer
                         bRen.Write(bRenamer, 0, bRenamer.Length)
                         bRen.Flush()
                         bRen.Close()
