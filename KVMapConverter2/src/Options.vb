@@ -92,19 +92,19 @@ Public Class Options
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' Cancelling the folder dialog leaves the current path unchanged.
         If FolderBrowserDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-            stdInputPath.Text = (FolderBrowserDialog1.SelectedPath)
+            stdInputPath.Text = FolderBrowserDialog1.SelectedPath
         End If
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         If FolderBrowserDialog2.ShowDialog = Windows.Forms.DialogResult.OK Then
-            stdOutputPath.Text = (FolderBrowserDialog2.SelectedPath)
+            stdOutputPath.Text = FolderBrowserDialog2.SelectedPath
         End If
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         If FolderBrowserDialog3.ShowDialog = Windows.Forms.DialogResult.OK Then
-            stdOutputMapPath.Text = (FolderBrowserDialog3.SelectedPath)
+            stdOutputMapPath.Text = FolderBrowserDialog3.SelectedPath
         End If
     End Sub
 
@@ -119,7 +119,7 @@ Public Class Options
         remToolBrushes.Checked = My.Settings.remToolBrushes
         CreatePrefab.Checked = My.Settings.createPrefab
         ' Both radio buttons share GroupBox3, so exactly one of them ends up checked.
-        CreateMap.Checked = My.Settings.createPrefab.Equals(False)
+        CreateMap.Checked = Not My.Settings.createPrefab
 
         ' The saved label must exactly match an item of ComboBox4 to be reselected.
         ComboBox4.SelectedItem = My.Settings.lightSettingsValue
@@ -167,11 +167,8 @@ Public Class Options
         End If
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AutoUpdate.CheckedChanged
-        ' Visual Basic converts True to -1 and False to 0, so True * -1 gives 1, which converts
-        ' back to True, and False gives 0, which is False. The result always equals
-        ' AutoUpdate.Checked.
-        updateTime.Enabled = AutoUpdate.Checked * -1
+    Private Sub AutoUpdate_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AutoUpdate.CheckedChanged
+        updateTime.Enabled = AutoUpdate.Checked
     End Sub
 
 End Class
