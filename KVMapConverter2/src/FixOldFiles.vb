@@ -17,7 +17,7 @@ Public Class FixOldFiles
     End Sub
 
     Function fix(ByVal file As String) 'File fixer mit Darstellung
-        Dim anzahlZeichen As Int32 = 0
+        Dim anzahlZeilen As Int32 = 0
         Dim cl As Int32 = 0
         Dim p As Int32 = 0
         Dim tmp As New System.IO.StreamReader(file)
@@ -30,12 +30,12 @@ Public Class FixOldFiles
             Me.Text = title & "Fixing: " & file.Substring(file.LastIndexOf("\") + 1)
         End If
         eingabe = tmp.ReadToEnd
-        wb = Split(eingabe.Replace(vbCrLf, vbLf), vbLf)
-        anzahlZeichen = wb.Length
+        zeilen = Split(eingabe.Replace(vbCrLf, vbLf), vbLf)
+        anzahlZeilen = zeilen.Length
         tmp.Close()
         tempAusgabe = ""
         Try
-            For Each stringDaten In wb
+            For Each stringDaten In zeilen
                 If Not stringDaten Is Nothing Then
                     ' Case-sensitive match that drops the whole line wherever the flag appears in
                     ' it.
@@ -43,7 +43,7 @@ Public Class FixOldFiles
                         tempAusgabe = tempAusgabe & stringDaten & vbNewLine
                     End If
                     cl = cl + 1
-                    p = (100 * (cl / anzahlZeichen)) 'progress
+                    p = (100 * (cl / anzahlZeilen)) 'progress
                     ' The bar is only set when the percentage changes, so a long file does not
                     ' redraw on every line.
                     If Not p = tempP Then
@@ -57,9 +57,8 @@ Public Class FixOldFiles
         End Try
         PB.Value = 0
         ' Cuts at the last ".map", ignoring case, so "C:\maps\bridge.map" becomes
-        ' "C:\maps\bridge" and then "C:\maps\bridge_fixed.map".
-        tempSave(0) = file.Substring(0, InStrRev(file, ".map", , CompareMethod.Text) - 1)
-        file = tempSave(0).ToString & "_fixed" & ".map"
+        ' "C:\maps\bridge_fixed.map".
+        file = file.Substring(0, InStrRev(file, ".map", , CompareMethod.Text) - 1) & "_fixed" & ".map"
 
         ' False overwrites any earlier _fixed file.
         tempWrite = New System.IO.StreamWriter(file, False)
@@ -113,9 +112,8 @@ Public Class FixOldFiles
         End If
     End Sub
 
-    Dim wb() As String
+    Dim zeilen() As String
     Dim eingabe As String
     Dim tempAusgabe As String
     Dim tempP As Int32 = 0
-    Dim tempSave(2) As String
 End Class
