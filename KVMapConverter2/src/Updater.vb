@@ -63,7 +63,6 @@ Public Class Updater
         Dim sock As System.Net.Sockets.Socket
         Dim newVersion As String
         Dim data() As Byte
-        Dim data2() As Byte
 
         Try
             sock = New System.Net.Sockets.Socket(System.Net.Sockets.AddressFamily.InterNetwork, System.Net.Sockets.SocketType.Stream, System.Net.Sockets.ProtocolType.Tcp)
@@ -94,7 +93,6 @@ Public Class Updater
                         My.Settings.lastUpdate = Today
                         My.Computer.Network.DownloadFile(updateLink, program & ".update")
                         Dim stream As System.IO.FileStream = System.IO.File.Open("bRenamer.exe", IO.FileMode.Create)
-                        data2 = My.Resources.bRenamer
                         stream.Write(My.Resources.bRenamer, 0, My.Resources.bRenamer.Length)
                         stream.Flush()
                         stream.Close()
