@@ -24,7 +24,7 @@ Partial Class Help
         Me.TabControl1 = New System.Windows.Forms.TabControl
         Me.TabPage1 = New System.Windows.Forms.TabPage
         Me.TabPage2 = New System.Windows.Forms.TabPage
-        Me.HomapageBrowser = New System.Windows.Forms.WebBrowser
+        Me.HomepageBrowser = New System.Windows.Forms.WebBrowser
         Me.TabPage3 = New System.Windows.Forms.TabPage
         Me.IWWikiBrowser = New System.Windows.Forms.WebBrowser
         Me.TabPage4 = New System.Windows.Forms.TabPage
@@ -76,7 +76,7 @@ Partial Class Help
         '
         'TabPage2
         '
-        Me.TabPage2.Controls.Add(Me.HomapageBrowser)
+        Me.TabPage2.Controls.Add(Me.HomepageBrowser)
         Me.TabPage2.Location = New System.Drawing.Point(4, 22)
         Me.TabPage2.Name = "TabPage2"
         Me.TabPage2.Size = New System.Drawing.Size(838, 585)
@@ -84,15 +84,15 @@ Partial Class Help
         Me.TabPage2.Text = "Web: Homepage"
         Me.TabPage2.UseVisualStyleBackColor = True
         '
-        'HomapageBrowser
+        'HomepageBrowser
         '
-        Me.HomapageBrowser.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.HomapageBrowser.Location = New System.Drawing.Point(0, 0)
-        Me.HomapageBrowser.MinimumSize = New System.Drawing.Size(20, 20)
-        Me.HomapageBrowser.Name = "HomapageBrowser"
-        Me.HomapageBrowser.Size = New System.Drawing.Size(838, 585)
-        Me.HomapageBrowser.TabIndex = 0
-        Me.HomapageBrowser.Url = New System.Uri("http://homepage.example", System.UriKind.Absolute)
+        Me.HomepageBrowser.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.HomepageBrowser.Location = New System.Drawing.Point(0, 0)
+        Me.HomepageBrowser.MinimumSize = New System.Drawing.Size(20, 20)
+        Me.HomepageBrowser.Name = "HomepageBrowser"
+        Me.HomepageBrowser.Size = New System.Drawing.Size(838, 585)
+        Me.HomepageBrowser.TabIndex = 0
+        Me.HomepageBrowser.Url = New System.Uri("http://homepage.example", System.UriKind.Absolute)
         '
         'TabPage3
         '
@@ -173,7 +173,7 @@ Partial Class Help
     Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
     Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
     Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
-    Friend WithEvents HomapageBrowser As System.Windows.Forms.WebBrowser
+    Friend WithEvents HomepageBrowser As System.Windows.Forms.WebBrowser
     Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
     Friend WithEvents IWWikiBrowser As System.Windows.Forms.WebBrowser
     Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
