@@ -1,7 +1,7 @@
 Public Class Form1Tests
     Inherits FormTest
 
-    ' Job 2: only the .vmf files of the input folder, sorted, at start and on "Reload input list".
+    ' Only the .vmf files of the input folder, sorted, at start and on "Reload input list".
     <Fact>
     Public Sub ListsTheVmfFilesOfTheInputFolder()
         For Each name As String In {"b.vmf", "a.vmf", "c.map", "notes.txt"}
@@ -54,7 +54,7 @@ Public Class ConvertTests
         Return File.ReadAllText(Path.Combine(outputFolder, "test.map"))
     End Function
 
-    ' Job 5: map mode writes the header, the light settings and every good brush.
+    ' Map mode writes the header, the light settings and every good brush.
     <Fact>
     Public Sub MapModeWritesEveryGoodBrush()
         Dim map As String = Convert(Settings.outputMapPath)
@@ -84,7 +84,7 @@ Public Class ConvertTests
         Assert.Contains(" (2 0 1) (0 64 0) (64 64 0) caulk 64 64", map)
     End Sub
 
-    ' Job 3: the list buttons add without duplicates and remove.
+    ' The list buttons add without duplicates and remove.
     <Fact>
     Public Sub ListButtonsAddWithoutDuplicatesAndRemove()
         For Each name As String In {"a.vmf", "b.vmf", "c.vmf"}
@@ -104,7 +104,7 @@ Public Class ConvertTests
         Assert.Empty(form.listeConv.Items)
     End Sub
 
-    ' Job 13: the fixed copy leaves out the weapon clip lines and keeps the rest.
+    ' The fixed copy leaves out the weapon clip lines and keeps the rest.
     <Fact>
     Public Sub FixOldFilesDropsTheWeaponClipLines()
         Dim folder As String = NewFolder()

@@ -1,7 +1,7 @@
 Public Class UpdateTests
     Inherits FormTest
 
-    ' Job 10: the check at start asks the server for the converter and records the check.
+    ' The check at start asks the server for the converter and records the check.
     <Fact>
     Public Sub AutomaticCheckAsksTheServerAndRecordsTheCheck()
         Dim listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 1313)
@@ -34,7 +34,7 @@ Public Class UpdateTests
         End Try
     End Sub
 
-    ' Job 9: the updater writes bRenamer.exe out of the converter's resources.
+    ' The updater writes bRenamer.exe out of the converter's resources.
     <Fact>
     Public Sub ResourcesHoldTheBRenamerProgram()
         Assert.Equal("bRenamer", Reflection.Assembly.Load(KV_Map_Converter_2.My.Resources.bRenamer).GetName().Name)

@@ -1,7 +1,7 @@
 Public Class WindowsTests
     Inherits FormTest
 
-    ' Job 1: what is saved on exit comes back, the line end of the light settings among it, while
+    ' What is saved on exit comes back, the line end of the light settings among it, while
     ' a setting never set follows the default of the build that runs, as after an update.
     <Fact>
     Public Sub SavedSettingsComeBackAfterAReload()
@@ -20,7 +20,7 @@ Public Class WindowsTests
         End Try
     End Sub
 
-    ' Job 6: OK stores the dialog's values and the preset's light settings.
+    ' OK stores the dialog's values and the preset's light settings.
     <Fact>
     Public Sub OptionsOkStoresTheDialogsValues()
         Dim dialog As Options = Forms.Options
@@ -80,7 +80,7 @@ Public Class WindowsTests
         Assert.False(Settings.createPrefab)
     End Sub
 
-    ' Job 7: OK keeps the typed light settings, Cancel the old ones.
+    ' OK keeps the typed light settings, Cancel the old ones.
     <Fact>
     Public Sub LightSettingsOkStoresTheTextAndCancelKeepsTheOld()
         Settings.tempLightSettings = "old"
@@ -95,7 +95,7 @@ Public Class WindowsTests
         Assert.Equal("typed", Settings.tempLightSettings)
     End Sub
 
-    ' Job 8: the main window and Options in the chosen language.
+    ' The main window and Options in the chosen language.
     <Theory>
     <InlineData("Deutsch", "1. Wähle Eingabeordner", "Optionen")>
     <InlineData("Nederlands", "1. Bron", "Instellen")>
@@ -105,7 +105,7 @@ Public Class WindowsTests
         Assert.Equal(options, Forms.Options.Text)
     End Sub
 
-    ' Job 12: About shows the settings' version and the description in the chosen language.
+    ' About shows the settings' version and the description in the chosen language.
     <Fact>
     Public Sub AboutShowsTheVersionAndTheDescription()
         Settings.language = "Deutsch"
@@ -114,7 +114,7 @@ Public Class WindowsTests
         Assert.StartsWith("Dieser Map Umwandler", Forms.AboutBox1.TextBoxDescription.Text)
     End Sub
 
-    ' Job 11: Help shows the tutorial from Help.rtf.
+    ' Help shows the tutorial from Help.rtf.
     <Fact>
     Public Sub HelpShowsTheTutorial()
         Forms.Help.Show()

@@ -26,7 +26,7 @@ namespace bRenamer.Tests
             return dir;
         }
 
-        // Job 14: the update is moved over the existing program file.
+        // The update is moved over the existing program file.
         [Fact]
         public void MovesTheUpdateOverTheProgram()
         {
